@@ -3,17 +3,16 @@ Partial Class admin_badpasswords_add
     Implements System.Web.SessionState.IRequiresSessionState
 
     Protected Sub Page_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        ' These checks run only on the first request, not on the Save postback.
+        Passwordstate.Common.QuerySessionStatus(Page.Request.Url.AbsolutePath)
+
+        ' Check they have access to this page or not
+        If Passwordstate.SecurityAdmin.QueryIfSecurityAdminRole("PS Bad Passwords") = False Then
+            ' True ends the response here, so nothing below runs for users without the role.
+            Response.Redirect("/error/nonsecurityadmin.aspx", True)
+        End If
+
         If Page.IsPostBack = False Then
-            Passwordstate.Common.QuerySessionStatus(Page.Request.Url.AbsolutePath)
-
             litHead.Text = Environment.NewLine & Passwordstate.Common.ReturnCSSStyling()
-
-            ' Check they have access to this page or not
-            If Passwordstate.SecurityAdmin.QueryIfSecurityAdminRole("PS Bad Passwords") = False Then
-                ' True ends the response here, so nothing below runs for users without the role.
-                Response.Redirect("/error/nonsecurityadmin.aspx", True)
-            End If
 
             BadPassword.Focus()
         End If

@@ -13,10 +13,10 @@ Public Class AddPageTests
         Return response.Content.ReadAsStringAsync().Result
     End Function
 
-    ''' <summary>Opens Add.aspx, types the word and clicks the button: the form's hidden fields go back with it.</summary>
-    Private Shared Function PostBack(ByVal client As HttpClient, ByVal button As String, ByVal word As String) As HttpResponseMessage
+    ''' <summary>Opens Add.aspx (as formFrom where given), types the word and clicks the button: the form's hidden fields go back with it.</summary>
+    Private Shared Function PostBack(ByVal client As HttpClient, ByVal button As String, ByVal word As String, Optional ByVal formFrom As HttpClient = Nothing) As HttpResponseMessage
         Dim fields As New Dictionary(Of String, String) From {{"__EVENTTARGET", button}, {"BadPassword", word}}
-        For Each hidden As Match In Regex.Matches(Html(client.GetAsync("/Add.aspx").Result), "type=""hidden"" name=""(\w+)"" id=""\w+"" value=""([^""]*)""")
+        For Each hidden As Match In Regex.Matches(Html(If(formFrom, client).GetAsync("/Add.aspx").Result), "type=""hidden"" name=""(\w+)"" id=""\w+"" value=""([^""]*)""")
             If hidden.Groups(1).Value <> "__EVENTTARGET" Then fields(hidden.Groups(1).Value) = WebUtility.HtmlDecode(hidden.Groups(2).Value)
         Next
         Return client.PostAsync("/Add.aspx", New FormUrlEncodedContent(fields)).Result
@@ -59,6 +59,8 @@ Public Class AddPageTests
     Public Sub AUserWithoutTheRoleIsSentToTheErrorPage()
         Dim user As HttpClient = SignIn("user")
         AssertRedirect(user, user.GetAsync("/Add.aspx").Result, "/error/nonsecurityadmin.aspx")
+        AssertRedirect(user, PostBack(user, "SaveButton", word, client), "/error/nonsecurityadmin.aspx")
+        AssertRedirect(client, PostBack(client, "SaveButton", word), "/default.aspx")
     End Sub
 
     <Fact>
